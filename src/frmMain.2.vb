@@ -1,0 +1,6 @@
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+
+
+End Class
