@@ -224,6 +224,13 @@ Partial Public Class frmMain
 
         Me.Cursor = Cursors.Default
     End Sub
+
+    Private Sub mnuPlayList_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not IsAccessableITunes(True) Then Exit Sub
+
+        ' Tag は LibrarySource.Playlists での番号
+        goItunes.LibrarySource.Playlists.Item(MyCnv.ToInt(CType(sender, ToolStripItem).Tag)).PlayFirstTrack()
+    End Sub
 #End Region
 
 #Region " メニュー（ヘルプ）のクリックイベント "
@@ -686,6 +693,23 @@ Partial Public Class frmMain
             strOldPlayListDetailGroup = strPlayListDetailGroup
             SetTrackList(itpCurrentTrackPlayList)
         End With
+    End Sub
+
+    Private Sub mnuTrackList_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not IsAccessableITunes(True) Then Exit Sub
+
+        Select Case MyCnv.ToStr(CType(sender, ToolStripItem).Tag)
+            Case "AddPrev"
+                miTrackListPrevCount += 10
+            Case "AddNext"
+                miTrackListNextCount += 10
+            Case Else
+                ' Tag は曲のプレイリスト内での Index
+                CType(mnuTrackList.Tag, IITPlaylist).Tracks.Item(MyCnv.ToInt(CType(sender, ToolStripItem).Tag)).Play()
+                Exit Sub
+        End Select
+        ' 表示件数を広げてもう一度開く。開く時に DropDownOpening が一覧を作り直す
+        mnuTrackList.ShowDropDown()
     End Sub
 #End Region
 

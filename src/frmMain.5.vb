@@ -59,7 +59,7 @@ Partial Public Class frmMain
                     End With
                     ' Only the first 20 characters of the lyrics are passed. The cast throws for
                     ' tracks that are not file or CD tracks, and the Catch below reports it.
-                    strPath = ReplaceArgumentPlaceholder(strPath, "[lyrics]", Replace(Left(MyCnv.ToStr(CType(goItunes.CurrentTrack, IITFileOrCDTrack).Lyrics), 20), """", "", , , Microsoft.VisualBasic.CompareMethod.Binary))
+                    strPath = ReplaceArgumentPlaceholder(strPath, "[lyrics]", Replace(Strings.Left(MyCnv.ToStr(CType(goItunes.CurrentTrack, IITFileOrCDTrack).Lyrics), 20), """", "", , , Microsoft.VisualBasic.CompareMethod.Binary))
                     ' The lyrics poll starts only when the path contained a placeholder.
                     TimerForCheckLyrics.Start() 'このTimerをタイムに外部プロセスで取得した歌詞をTextへ戻す
                 End If

@@ -442,7 +442,7 @@ Partial Public Class frmSetting
                 Exit Sub
             End If
             ' Turned off before deleting, so the exit below does not write the settings back.
-            My.Settings.SaveMySettingsOnExit(False)
+            My.Application.SaveMySettingsOnExit = False
 
             If .DirectoryExists(strFolderPath) Then
                 Try

@@ -84,7 +84,7 @@ Public Class frmSleepTimer
         End If
     End Sub
 
-    Private Sub txtNumericUpDown_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSleepTrackCount.Leave, txtVolumeDownSlowlyRate.Leave
+    Private Sub txtNumericUpDown_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSleepTrackCount.Leave, txtVolumeDownSlowlyRate.Leave, txtSleepMinute.Leave
         With CType(sender, NumericUpDown)
             ' Setting Value to its current value raises no ValueChanged, so going through Maximum
             ' forces a change and refreshes the shown text and the bound setting.

@@ -27,6 +27,14 @@ Public Class MyCommon
         Return objTitle.Title
     End Function
 #End Region
+#Region " GetUserConfigPath "
+    ''' <summary>
+    ''' このユーザーの設定ファイル（user.config）のパス
+    ''' </summary>
+    Public Shared Function GetUserConfigPath() As String
+        Return System.Configuration.ConfigurationManager.OpenExeConfiguration(System.Configuration.ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath
+    End Function
+#End Region
 #Region " ShowMsg "
     Public Shared Function ShowMsg(ByRef frmPar As Form, _
                                    ByVal Prompt As Object, _

@@ -13,7 +13,7 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.iTunesController.frmStartup
+            Me.MainForm = Global.iTunesController.frmMain
         End Sub
     End Class
 End Namespace

@@ -1,0 +1,3 @@
+Public Class frmTool_TrackInfo
+
+End Class
