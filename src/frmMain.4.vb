@@ -502,6 +502,8 @@ Partial Public Class frmMain
             With goItunes.LibraryPlaylist.Tracks
                 Dim intTrack As Integer
                 For intTrack = 1 To .Count
+                    ' 削除で曲数が減った時は、減った分だけ早く終える
+                    If intTrack > .Count Then Exit For
                     '選択された処理を行う
                     Select Case intCommanType
                         Case 1, 2
@@ -552,6 +554,8 @@ Partial Public Class frmMain
 
                                         Case MsgBoxResult.Yes
                                             .Item(intTrack).Delete()
+                                            ' 後ろの曲が1つ詰まるので、同じ番号をもう一度調べる
+                                            intTrack -= 1
                                         Case MsgBoxResult.Cancel
                                             Exit For
                                     End Select

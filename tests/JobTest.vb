@@ -1,0 +1,505 @@
+Imports System.Linq
+
+''' <summary>
+''' shared/JOBS.md の仕事を、利用者と同じ操作（メニューのクリック、キー、フォームのイベント）で1つずつ確かめる。
+''' </summary>
+<Collection("UI")>
+Public Class JobTest
+
+    <Fact>
+    Public Sub Job01_ShowsThePlayingTrack()
+        Run(Sub()
+                ResetPlayer()
+                Main.goItunes.LibraryPlaylist.Tracks.Item(1).Play()
+                Tick()
+                Assert.Equal("One - Alpha", Main.Text)
+                Assert.Equal("3:20", Main.lblTime.Text)
+                Assert.Equal(200, Main.barPosition.PositionMax)
+                Assert.Equal("line1" & vbCrLf & "line2", Main.txtLyrics.Text)
+                Assert.True(Main.picArtWork.Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job02_PlayPauseNextPrevious()
+        Run(Sub()
+                ResetPlayer()
+                Main.mnuPlayPause.PerformClick()
+                Assert.Equal(ITPlayerState.ITPlayerStatePlaying, Main.goItunes.PlayerState)
+                Main.mnuMoveNext.PerformClick()
+                Assert.Equal("Two", Main.goItunes.CurrentTrack.Name)
+                ' 再生中に2秒を過ぎていれば、まず曲の先頭へ戻る
+                Main.goItunes.PlayerPosition = 30
+                Main.mnuMovePrev.PerformClick()
+                Assert.Equal("Two", Main.goItunes.CurrentTrack.Name)
+                Assert.InRange(Main.goItunes.PlayerPosition, 0, 1)
+                Main.mnuNotifyIcon_MovePrev.PerformClick()
+                Assert.Equal("One", Main.goItunes.CurrentTrack.Name)
+                Main.mnuNotifyIcon_PlayPause.PerformClick()
+                Assert.Equal(ITPlayerState.ITPlayerStateStopped, Main.goItunes.PlayerState)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job03_SeekKey()
+        Run(Sub()
+                ResetPlayer()
+                PlayLibraryTrack(1)
+                Main.goItunes.PlayerPosition = 30
+                PressKey(Keys.Right)
+                Assert.Equal(35, Main.goItunes.PlayerPosition)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job04_VolumeAndMute()
+        Run(Sub()
+                ResetPlayer()
+                PressKey(Keys.Up)
+                Assert.Equal(55, Main.goItunes.SoundVolume)
+                Assert.Equal("音量：55%", Main.Text)
+                Main.mnuSoundMute.PerformClick()
+                Assert.True(Main.goItunes.Mute)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job05_ShuffleAndRepeat()
+        Run(Sub()
+                ResetPlayer()
+                PlayLibraryTrack(1)
+                Main.mnuState_Shuffle.PerformClick()
+                Assert.True(Main.goItunes.CurrentPlaylist.Shuffle)
+                Assert.Equal("シャッフルを解除", Main.mnuState_Shuffle.Text)
+                Main.mnuState_Repeat1.PerformClick()
+                Assert.Equal(ITPlaylistRepeatMode.ITPlaylistRepeatModeAll, Main.goItunes.CurrentPlaylist.SongRepeat)
+                Assert.Equal("リピートを解除", Main.mnuState_Repeat1.Text)
+                ' リピートのホットキーは 全曲 → 1曲 → 解除 と回る
+                PressKey(Keys.Control Or Keys.R)
+                Assert.Equal(ITPlaylistRepeatMode.ITPlaylistRepeatModeOne, Main.goItunes.CurrentPlaylist.SongRepeat)
+                Tick()
+                Assert.False(Main.mnuState_Repeat1.Checked)
+                Assert.Equal("1曲リピートを解除", Main.mnuState_Repeat2.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job06_RepeatAB()
+        Run(Sub()
+                ResetPlayer()
+                PlayLibraryTrack(1)
+                Main.goItunes.PlayerPosition = 50
+                Tick()
+                Main.mnuRepeatA.PerformClick()
+                Main.goItunes.PlayerPosition = 100
+                Tick()
+                Main.mnuRepeatB.PerformClick()
+                Main.goItunes.PlayerPosition = 150
+                Tick()
+                Assert.Equal(50, Main.goItunes.PlayerPosition)
+                ' A-B の間だけへシークする
+                Assert.Equal(50, CallPrivate("SetPlayerPosition", 10))
+                Assert.Equal(100, CallPrivate("SetPlayerPosition", 190))
+                Assert.Equal(100, Main.goItunes.PlayerPosition)
+                Main.mnuRepeatA.PerformClick()
+                Main.mnuRepeatB.PerformClick()
+                Assert.False(Main.barPositionRepeatAB.Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job07_Rating()
+        Run(Sub()
+                ResetPlayer()
+                Dim objTrack As IITFileOrCDTrack = PlayLibraryTrack(2)
+                Main.mnuState_Rating3.PerformClick()
+                Assert.Equal(60, objTrack.Rating)
+                Tick()
+                Assert.Equal("★★★☆☆", Main.mnuState_Rating.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job08_EditLyrics()
+        Run(Sub()
+                ResetPlayer()
+                Dim objTrack As IITFileOrCDTrack = PlayLibraryTrack(1)
+                Main.mnuState_UpdateLyrics.PerformClick()
+                Assert.False(Main.txtLyrics.ReadOnly)
+                Main.txtLyrics.Text = "new lyrics"
+                Main.mnuState_UpdateLyrics.PerformClick()
+                Assert.Equal("new lyrics", objTrack.Lyrics)
+                Assert.True(Main.txtLyrics.ReadOnly)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job09_PlaylistsMenu()
+        Run(Sub()
+                ResetPlayer()
+                Main.goItunes.LibrarySource.Playlists.Item(3).PlayFirstTrack()
+                Main.mnuPlayLists.ShowDropDown()
+                Dim lstItems As List(Of ToolStripMenuItem) = Main.mnuPlayLists.DropDownItems.Cast(Of ToolStripMenuItem).ToList()
+                Main.mnuPlayLists.HideDropDown()
+                Assert.Equal({"Mix", "Drive"}, lstItems.Select(Function(i) i.Text))
+                Assert.True(lstItems(1).Checked)
+                lstItems(0).PerformClick()
+                Assert.Equal("Mix", Main.goItunes.CurrentPlaylist.Name)
+                Assert.Equal("One", Main.goItunes.CurrentTrack.Name)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job10_TrackListMenu()
+        Run(Sub()
+                Settings.frmSetting_txtTrackListPrev_Value = 0
+                Settings.frmSetting_txtTrackListNext_Value = 1
+                Try
+                    ResetPlayer()
+                    PlayLibraryTrack(3)
+                    Main.mnuTrackList.ShowDropDown()
+                    Assert.Equal({" - 前の10曲を表示 -", "3. Three - Beta (4:00)", "4. Four - Beta (2:30)", " - 次の10曲を表示 -"},
+                                 TrackListTexts())
+                    Main.mnuTrackList.DropDownItems(3).PerformClick()
+                    Assert.Equal({" - 前の10曲を表示 -", "3. Three - Beta (4:00)", "4. Four - Beta (2:30)", "5. Five - Gamma (3:30)", "6. Six - Gamma (3:10)"},
+                                 TrackListTexts())
+                    Assert.True(CType(Main.mnuTrackList.DropDownItems(1), ToolStripMenuItem).Checked)
+                    Main.mnuTrackList.DropDownItems(3).PerformClick()
+                    Assert.Equal("Five", Main.goItunes.CurrentTrack.Name)
+                Finally
+                    Main.mnuTrackList.HideDropDown()
+                    Settings.frmSetting_txtTrackListPrev_Value = 10
+                    Settings.frmSetting_txtTrackListNext_Value = 10
+                End Try
+            End Sub)
+    End Sub
+
+    Private Function TrackListTexts() As String()
+        Return Main.mnuTrackList.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub Job11_SleepTimer()
+        Run(Sub()
+                ResetPlayer()
+                PlayLibraryTrack(1, False)
+                Answer(Sub(f) CType(f, frmSleepTimer).btnOK.PerformClick())
+                Main.mnuShowSleepTimer.PerformClick()
+                Tick()
+                Assert.Matches("^29分5\d秒後（\d+:\d\d:\d\d）に停止します$", Main.Text)
+                ' 時刻が来ると停止し、タイトルを戻す
+                SetPrivateField("mdSleepTime", Now.AddSeconds(-1))
+                Tick()
+                Assert.Equal(ITPlayerState.ITPlayerStateStopped, Main.goItunes.PlayerState)
+                Assert.Equal("One - Alpha", Main.Text)
+                Assert.False(CBool(PrivateField("mbSleep")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job12_SettingsDialog()
+        Run(Sub()
+                Try
+                    ResetPlayer()
+                    PlayLibraryTrack(1)
+                    Answer(Sub(f)
+                               With CType(f, frmSetting)
+                                   .TabControl1.SelectedTab = .tabShow2
+                                   .txtTrackInfoFormat_TitleNm.Text = "[Artist]: [Name]"
+                                   .lstShowButtons.Items("mnuRepeatA").Checked = False
+                                   .btnOK.PerformClick()
+                               End With
+                           End Sub)
+                    Main.mnuSetting.PerformClick()
+                    Assert.Equal("[Artist]: [Name]", Settings.frmSetting_txtTrackInfoFormat_TitleNm_Text)
+                    Assert.Equal("Alpha: One", Main.Text)
+                    Assert.Equal("mnuRepeatA", Settings.frmMain_ToolStrip1_Overflow_Always_Items)
+                    Assert.Equal(ToolStripItemOverflow.Always, Main.mnuRepeatA.Overflow)
+                Finally
+                    Settings.frmSetting_txtTrackInfoFormat_TitleNm_Text = "[Name] - [Artist]"
+                    Settings.frmMain_ToolStrip1_Overflow_Always_Items = ""
+                    Main.mnuRepeatA.Overflow = ToolStripItemOverflow.AsNeeded
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job13_HotKey()
+        Run(Sub()
+                ResetPlayer()
+                PlayLibraryTrack(1)
+                PressKey(Keys.Space)
+                Assert.Equal(ITPlayerState.ITPlayerStatePlaying, Main.goItunes.PlayerState)
+                PressKey(Keys.Control Or Keys.D5)
+                Assert.Equal(100, Main.goItunes.CurrentTrack.Rating)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job14_TrayIcon()
+        Run(Sub()
+                Settings.frmSetting_chkShowInTaskTrayOnClose_Checked = True
+                Try
+                    ResetPlayer()
+                    PlayLibraryTrack(1)
+                    Main.Close()
+                    Assert.False(Main.Visible)
+                    ' ダブルクリックは「再生／一時停止」、クリックは「コントローラを表示」
+                    CallPrivate("NotifyIcon1_MouseDoubleClick", Main.NotifyIcon1, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+                    Assert.Equal(ITPlayerState.ITPlayerStatePlaying, Main.goItunes.PlayerState)
+                    CallPrivate("NotifyIcon1_MouseClick", Main.NotifyIcon1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                    Wait(SystemInformation.DoubleClickTime + 300)
+                    Assert.True(Main.Visible)
+                Finally
+                    Settings.frmSetting_chkShowInTaskTrayOnClose_Checked = False
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job15_TrackInfo()
+        Run(Sub()
+                ResetPlayer()
+                PlayLibraryTrack(2)
+                Main.mnuShowTrackInfo.PerformClick()
+                With Forms.frmTool_TrackInfo
+                    Assert.True(.Visible)
+                    Assert.Equal("Two", CType(.PropertyGrid1.SelectedObject, IITTrack).Name)
+                    .Close()
+                End With
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job16_About()
+        Run(Sub()
+                Dim strTitle As String = Nothing
+                Answer(Sub(f)
+                           strTitle = CType(f, frmAbout).lblTitle.Text
+                           CType(f, frmAbout).btnOK.PerformClick()
+                       End Sub)
+                Main.mnuAbout.PerformClick()
+                Assert.Equal("iTunesController", strTitle)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job17_ExternalProgram()
+        Run(Sub()
+                Dim strOut As String = IO.Path.Combine(LibraryFolder, "args.txt")
+                Dim strScript As String = IO.Path.Combine(LibraryFolder, "ext.sh")
+                IO.File.WriteAllText(strScript, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & strOut & """" & vbLf)
+                Process.Start("chmod", "+x """ & strScript & """").WaitForExit()
+                IO.File.Delete(strOut)
+                Settings.frmSetting_txtExternalProgramPath1_Text = strScript & " [artist] [title] [lyrics]"
+                Try
+                    ResetPlayer()
+                    Dim objTrack As IITFileOrCDTrack = PlayLibraryTrack(3)
+                    Main.mnuTool_CallExternalProgramPath1.PerformClick()
+                    Do Until IO.File.Exists(strOut) AndAlso IO.File.ReadAllText(strOut) <> ""
+                        Wait(100)
+                    Loop
+                    Assert.Equal("Beta Three classic words", IO.File.ReadAllText(strOut).Trim())
+                    ' 外部プログラムが書いた歌詞を読み直す
+                    objTrack.Lyrics = "written"
+                    Wait(Main.TimerForCheckLyrics.Interval + 200)
+                    Tick()
+                    Assert.Equal("written", Main.txtLyrics.Text)
+                Finally
+                    Settings.frmSetting_txtExternalProgramPath1_Text = ""
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job18_Reload()
+        Run(Sub()
+                ResetPlayer()
+                Dim objTrack As IITFileOrCDTrack = PlayLibraryTrack(1)
+                objTrack.Lyrics = "reloaded"
+                Tick()
+                Assert.Equal("line1" & vbCrLf & "line2", Main.txtLyrics.Text)
+                Main.mnuTool_Reload.PerformClick()
+                Tick()
+                Assert.Equal("reloaded", Main.txtLyrics.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job19_OpenFolderOfPlayingFile()
+        Run(Sub()
+                ' EXPLORER.EXE の代わりに、頼まれた引数をファイルに書くスクリプトを PATH の先頭に置く
+                Dim strBin As String = IO.Path.Combine(LibraryFolder, "bin")
+                Dim strOut As String = IO.Path.Combine(LibraryFolder, "explorer.txt")
+                IO.Directory.CreateDirectory(strBin)
+                IO.File.WriteAllText(IO.Path.Combine(strBin, "EXPLORER.EXE"), "#!/bin/sh" & vbLf & "echo ""$@"" > """ & strOut & """" & vbLf)
+                Process.Start("chmod", "+x """ & IO.Path.Combine(strBin, "EXPLORER.EXE") & """").WaitForExit()
+                Environment.SetEnvironmentVariable("PATH", strBin & IO.Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+                IO.File.Delete(strOut)
+                ResetPlayer()
+                PlayLibraryTrack(1)
+                Main.mnuTool_再生中のファイルを含むフォルダを開く.PerformClick()
+                Do Until IO.File.Exists(strOut) AndAlso IO.File.ReadAllText(strOut) <> ""
+                    Wait(100)
+                Loop
+                ' 引用符はここの引数の解釈で外れる
+                Assert.Equal("/select," & IO.Path.Combine(LibraryFolder, "01.mp3"), IO.File.ReadAllText(strOut).Trim())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job20_ConvertGenres()
+        Run(Sub()
+                ResetPlayer()
+                Main.mnuTool_日本語のジャンル名を英語に一括変換.PerformClick()
+                Dim strLogFolder As String = MyCommon.GetAppPath()
+                Dim astrOldLogs() As String = IO.Directory.GetFiles(strLogFolder, "ジャンル名の変換処理ログ_*.log")
+                Answer(Reply(DialogResult.OK), Reply(DialogResult.OK))
+                Forms.frmTool_CnvGenreJpToEn.btnCnv.PerformClick()
+                Forms.frmTool_CnvGenreJpToEn.Close()
+                With Main.goItunes.LibraryPlaylist.Tracks
+                    Assert.Equal({"Rock", "Jazz", "Classical", "Pop", "Rock", "Rock"}, Enumerable.Range(1, .Count).Select(Function(i) .Item(i).Genre))
+                End With
+                Dim strLog As String = IO.Directory.GetFiles(strLogFolder, "ジャンル名の変換処理ログ_*.log").Except(astrOldLogs).Single()
+                Dim astrLines() As String = IO.File.ReadAllLines(strLog)
+                IO.File.Delete(strLog)
+                Assert.Equal({"1" & vbTab & "ロック" & vbTab & "Rock" & vbTab & "Alpha" & vbTab & "One", "2" & vbTab & "ジャズ" & vbTab & "Jazz" & vbTab & "Alpha" & vbTab & "Two",
+                              "4" & vbTab & "ポップ" & vbTab & "Pop" & vbTab & "Beta" & vbTab & "Four"}, astrLines)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job21_LyricsPlaylistAndDeleteMissing()
+        Run(Sub()
+                ResetPlayer()
+                Answer(Reply(DialogResult.OK, "With"), Reply(DialogResult.OK), Reply(DialogResult.OK))
+                Main.mnuTool_歌詞が設定されている曲のプレイリスト作成.PerformClick()
+                With Main.goItunes.LibrarySource.Playlists
+                    Assert.Equal("With", .Item(.Count).Name)
+                    ' Classical の曲は歌詞があっても入れない
+                    Assert.Equal({"One", "Five"}, .Item(.Count).Tracks.Cast(Of IITTrack).Select(Function(t) t.Name))
+                End With
+                Answer(Reply(DialogResult.OK), Reply(DialogResult.Yes), Reply(DialogResult.OK))
+                Main.mnuTool_元ファイルが存在しない曲を削除.PerformClick()
+                Assert.Equal({"One", "Two", "Three", "Five", "Six"}, Main.goItunes.LibraryPlaylist.Tracks.Cast(Of IITTrack).Select(Function(t) t.Name))
+                Assert.Equal("処理を完了しました。", Messages.Last())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job22_ShowPlayerWindow()
+        Run(Sub()
+                ResetPlayer()
+                Main.goItunes.BrowserWindow.Minimized = True
+                Main.mnuShowITunes.PerformClick()
+                Assert.False(Main.goItunes.BrowserWindow.Minimized)
+                Main.mnuShowITunes.PerformClick()
+                Assert.True(Main.goItunes.BrowserWindow.Minimized)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job23_WindowSizeAndTitleScroll()
+        Run(Sub()
+                Settings.frmSetting_chkScrollTitleNm_Checked = True
+                Settings.frmSetting_txtScrollTitleNmWaitSec_Value = 1
+                Try
+                    ResetPlayer()
+                    Main.Width += 20
+                    GetType(Form).InvokeMember("OnResizeEnd", Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, Main, New Object() {EventArgs.Empty})
+                    Assert.Equal(Main.Width, Settings.frmMain_Width)
+                    PlayLibraryTrack(1)
+                    ' 待ち時間（1秒）を過ぎると1文字ずつ左へ回る
+                    Tick()
+                    Tick()
+                    Assert.Equal("One - Alpha", Main.Text)
+                    Tick()
+                    Assert.Equal("ne - Alpha O", Main.Text)
+                Finally
+                    Settings.frmSetting_chkScrollTitleNm_Checked = False
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job24_ArtworkWindow()
+        Run(Sub()
+                Settings.frmSetting_cboArtWorkPosition_Text = "右"
+                Try
+                    ResetPlayer()
+                    PlayLibraryTrack(1)
+                    With Forms.frmArtWork
+                        Assert.True(.Visible)
+                        Assert.Equal(Main.Right, .Left)
+                        Assert.Equal(New Drawing.Size(80, 80), .ClientSize)
+                        Assert.NotNull(.picArtWork.Image)
+                        .Close()
+                    End With
+                Finally
+                    Settings.frmSetting_cboArtWorkPosition_Text = "歌詞の右下"
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job25_TaskbarProgress()
+        Run(Sub()
+                ResetPlayer()
+                PlayLibraryTrack(1)
+                Dim objOut As New IO.StringWriter
+                Dim objOldOut As IO.TextWriter = Console.Out
+                Console.SetOut(objOut)
+                Try
+                    Tick()
+                    Main.goItunes.PlayPause()
+                    Main.goItunes.PlayerPosition = 20
+                    Tick()
+                Finally
+                    Console.SetOut(objOldOut)
+                End Try
+                ' 停止中は黄色（一時停止）、再生中は緑色（通常）と位置
+                Assert.Equal({"Taskbar: progress state Paused", "Taskbar: progress state Normal", "Taskbar: progress value 20/200"},
+                             objOut.ToString().Split({vbLf, vbCr}, StringSplitOptions.RemoveEmptyEntries))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job26_EndPausesAndQuitsThePlayer()
+        Run(Sub()
+                Settings.frmSetting_chkStopWithITunes_Checked = True
+                Settings.frmSetting_chkEndWithITunes_Checked = True
+                Try
+                    ResetPlayer()
+                    PlayLibraryTrack(1, False)
+                    Dim frm As frmMain = Main
+                    Answer(Reply(DialogResult.Yes))
+                    frm.mnuEnd.PerformClick()
+                    Assert.True(frm.IsDisposed)
+                    Assert.Null(frm.goItunes)
+                    ' 終了したプレーヤーは、次に繋ぐ時にライブラリを読み直す
+                    Assert.Null(New iTunesApp().CurrentTrack)
+                Finally
+                    Settings.frmSetting_chkStopWithITunes_Checked = False
+                    Settings.frmSetting_chkEndWithITunes_Checked = False
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job27_SecondStartShowsTheWindow()
+        Run(Sub()
+                Settings.frmSetting_chkShowInTaskTrayOnClose_Checked = True
+                Try
+                    Main.Close()
+                    Assert.False(Main.Visible)
+                    GetType(Global.iTunesController.My.MyApplication).InvokeMember("MyApplication_StartupNextInstance", Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance,
+                        Nothing, New Global.iTunesController.My.MyApplication(),
+                        New Object() {Nothing, New ApplicationServices.StartupNextInstanceEventArgs(New ObjectModel.ReadOnlyCollection(Of String)(New String() {}), True)})
+                    Assert.True(Main.Visible)
+                Finally
+                    Settings.frmSetting_chkShowInTaskTrayOnClose_Checked = False
+                End Try
+            End Sub)
+    End Sub
+
+End Class
