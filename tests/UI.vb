@@ -101,6 +101,13 @@ Friend Module UI
     End Sub
 
     ''' <summary>
+    ''' UI スレッドのループが終わるのを待つ（コントローラが Application.Exit した後）
+    ''' </summary>
+    Friend Sub WaitForLoopEnd()
+        mobjThread.Join(5000)
+    End Sub
+
+    ''' <summary>
     ''' プレーヤーを終了させ、ライブラリを読み直した新しいプレーヤーに繋ぎ直す。
     ''' </summary>
     Friend Sub ResetPlayer()
@@ -214,3 +221,23 @@ Friend Module UI
     Private Const PRIVATE_MEMBER As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
 
 End Module
+
+''' <summary>
+''' 全てのテストの後で、コントローラを UI スレッドで片付ける。Mono の NotifyIcon はフォームの components に入らないので
+''' 自分で破棄する（ファイナライザに任せると、X への接続が閉じた後でバルーンを閉じようとして落ちる）。
+''' </summary>
+<CollectionDefinition("UI")>
+Public Class UICollection
+    Implements ICollectionFixture(Of UIFixture)
+End Class
+
+Public Class UIFixture
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Run(Sub()
+                Main.NotifyIcon1.Dispose()
+                Main.Dispose()
+            End Sub)
+    End Sub
+End Class
