@@ -202,6 +202,7 @@ Public Class JobTest
                 Try
                     ResetPlayer()
                     PlayLibraryTrack(1)
+                    Dim astrButtons() As String = ToolStripNames()
                     Answer(Sub(f)
                                With CType(f, frmSetting)
                                    .TabControl1.SelectedTab = .tabShow2
@@ -215,6 +216,8 @@ Public Class JobTest
                     Assert.Equal("Alpha: One", Main.Text)
                     Assert.Equal("mnuRepeatA", Settings.frmMain_ToolStrip1_Overflow_Always_Items)
                     Assert.Equal(ToolStripItemOverflow.Always, Main.mnuRepeatA.Overflow)
+                    ' ボタンの並びはそのまま（一覧に無い非表示の mnuArtistList は外れる）
+                    Assert.Equal(astrButtons.Where(Function(n) n <> "mnuArtistList"), ToolStripNames())
                 Finally
                     Settings.frmSetting_txtTrackInfoFormat_TitleNm_Text = "[Name] - [Artist]"
                     Settings.frmMain_ToolStrip1_Overflow_Always_Items = ""
@@ -222,6 +225,11 @@ Public Class JobTest
                 End Try
             End Sub)
     End Sub
+
+    Private Function ToolStripNames() As String()
+        ' 右寄せのボタンは、コレクションでの位置ではなく右から並ぶので、左寄せの後に分けて比べる
+        Return Main.ToolStrip1.Items.Cast(Of ToolStripItem).OrderBy(Function(i) i.Alignment).Select(Function(i) i.Name).ToArray()
+    End Function
 
     <Fact>
     Public Sub Job13_HotKey()
