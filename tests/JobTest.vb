@@ -296,18 +296,13 @@ Public Class JobTest
         Run(Sub()
                 Dim strOut As String = IO.Path.Combine(LibraryFolder, "args.txt")
                 Dim strScript As String = IO.Path.Combine(LibraryFolder, "ext.sh")
-                IO.File.WriteAllText(strScript, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & strOut & """" & vbLf)
-                Process.Start("chmod", "+x """ & strScript & """").WaitForExit()
-                IO.File.Delete(strOut)
+                WriteArgumentsScript(strScript, strOut)
                 Settings.frmSetting_txtExternalProgramPath1_Text = strScript & " [artist] [title] [lyrics]"
                 Try
                     ResetPlayer()
                     Dim objTrack As IITFileOrCDTrack = PlayLibraryTrack(3)
                     Main.mnuTool_CallExternalProgramPath1.PerformClick()
-                    Do Until IO.File.Exists(strOut) AndAlso IO.File.ReadAllText(strOut) <> ""
-                        Wait(100)
-                    Loop
-                    Assert.Equal("Beta Three classic words", IO.File.ReadAllText(strOut).Trim())
+                    Assert.Equal("Beta Three classic words", ReadArguments(strOut))
                     ' 外部プログラムが書いた歌詞を読み直す
                     objTrack.Lyrics = "written"
                     Wait(Main.TimerForCheckLyrics.Interval + 200)
@@ -340,18 +335,13 @@ Public Class JobTest
                 Dim strBin As String = IO.Path.Combine(LibraryFolder, "bin")
                 Dim strOut As String = IO.Path.Combine(LibraryFolder, "explorer.txt")
                 IO.Directory.CreateDirectory(strBin)
-                IO.File.WriteAllText(IO.Path.Combine(strBin, "EXPLORER.EXE"), "#!/bin/sh" & vbLf & "echo ""$@"" > """ & strOut & """" & vbLf)
-                Process.Start("chmod", "+x """ & IO.Path.Combine(strBin, "EXPLORER.EXE") & """").WaitForExit()
+                WriteArgumentsScript(IO.Path.Combine(strBin, "EXPLORER.EXE"), strOut)
                 Environment.SetEnvironmentVariable("PATH", strBin & IO.Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
-                IO.File.Delete(strOut)
                 ResetPlayer()
                 PlayLibraryTrack(1)
                 Main.mnuTool_再生中のファイルを含むフォルダを開く.PerformClick()
-                Do Until IO.File.Exists(strOut) AndAlso IO.File.ReadAllText(strOut) <> ""
-                    Wait(100)
-                Loop
                 ' 引用符はここの引数の解釈で外れる
-                Assert.Equal("/select," & IO.Path.Combine(LibraryFolder, "01.mp3"), IO.File.ReadAllText(strOut).Trim())
+                Assert.Equal("/select," & IO.Path.Combine(LibraryFolder, "01.mp3"), ReadArguments(strOut))
             End Sub)
     End Sub
 

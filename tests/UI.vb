@@ -132,6 +132,26 @@ Friend Module UI
     End Sub
 
     ''' <summary>
+    ''' 受けた引数をファイルに書く小さなスクリプトを作る
+    ''' </summary>
+    Friend Sub WriteArgumentsScript(ByVal strScript As String, ByVal strOut As String)
+        IO.File.WriteAllText(strScript, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & strOut & """" & vbLf)
+        Process.Start("chmod", "+x """ & strScript & """").WaitForExit()
+        IO.File.Delete(strOut)
+    End Sub
+
+    ''' <summary>
+    ''' スクリプトが書いた引数を待って読む
+    ''' </summary>
+    Friend Function ReadArguments(ByVal strOut As String) As String
+        Dim objWatch As Stopwatch = Stopwatch.StartNew()
+        Do Until (IO.File.Exists(strOut) AndAlso IO.File.ReadAllText(strOut) <> "") OrElse objWatch.ElapsedMilliseconds > 10000
+            Wait(100)
+        Loop
+        Return IO.File.ReadAllText(strOut).Trim()
+    End Function
+
+    ''' <summary>
     ''' メッセージを処理しながら待つ（UI スレッドの上で呼ぶ）
     ''' </summary>
     Friend Sub Wait(ByVal intMilliseconds As Integer)
