@@ -107,6 +107,11 @@ Partial Public Class frmMain
 
         End If
 
+        'Mono は持ち主が閉じても所有するフォームを隠すだけで、アプリケーションが終わらないので閉じる
+        For Each frmOwned As Form In Me.OwnedForms
+            frmOwned.Close()
+        Next
+
         ' A failed hotkey release only warns. The close still goes ahead.
         If Not moHotKey.HotKeyUnregister Then
             MyCommon.ShowMsg(Me, "グローバルホットキーの解除に失敗しました。", _

@@ -713,7 +713,8 @@ Partial Public Class frmMain
                 Exit Sub
         End Select
         ' 表示件数を広げてもう一度開く。開く時に DropDownOpening が一覧を作り直す
-        mnuTrackList.ShowDropDown()
+        ' （Mono はマウスのクリックを処理し終えてからドロップダウンを閉じるので、その後で開く）
+        BeginInvoke(New MethodInvoker(AddressOf mnuTrackList.ShowDropDown))
     End Sub
 #End Region
 

@@ -358,6 +358,8 @@ Partial Public Class frmMain
 
                                 picArtWork.Visible = True
                                 picArtWork.Image = Image.FromStream(fs)
+                                'Mono は隠れたコントロールをアンカーで動かさないので、右下を歌詞の右下に合わせてから大きさを変える
+                                picArtWork.Location = New Point(txtLyrics.Right - picArtWork.Width, txtLyrics.Bottom - picArtWork.Height)
                                 Dim sz As Size = picArtWork.Size
                                 'lyricの右下に配置する
                                 picArtWork.Size = GetArtWorkSize()
@@ -467,6 +469,13 @@ Partial Public Class frmMain
         End If
 
         NotifyIcon1.Visible = My.Settings.frmSetting_chkShowInTaskTray_Checked
+
+        'Mono のバインドは My.Settings の変更を追わないので、設定を読み直す
+        For Each ctlBound As Control In New Control() {Me, ToolStrip1, txtLyrics, barPosition, barPosition2}
+            For Each bndSetting As Binding In ctlBound.DataBindings
+                bndSetting.ReadValue()
+            Next
+        Next
 
         ShowContents(CheckState.Checked, True)
 

@@ -382,6 +382,15 @@ Partial Public Class frmSetting
         End Select
         My.Settings.frmMain_txtLyrics_BorderStyle = bsTmp
     End Sub
+
+    'ドロップダウンリストの選択（Mono は選択が変わっても TextChanged を出さないので、Text のバインドをここで書き戻す）
+    Private Sub cboDropDownList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+    cboArtWorkPosition.SelectedIndexChanged, cboArtWorkSize.SelectedIndexChanged, _
+    cboTaskTrayOnClickLeft1.SelectedIndexChanged, cboTaskTrayOnDoubleClick.SelectedIndexChanged, _
+    cboTaskTrayOnClickMiddle1.SelectedIndexChanged, cboTaskTrayOnClickMiddle2.SelectedIndexChanged, _
+    cboTaskbarProgressStateColor1.SelectedIndexChanged, cboTaskbarProgressStateColor2.SelectedIndexChanged
+        DirectCast(sender, ComboBox).DataBindings("Text").WriteValue()
+    End Sub
     '=========================================================================
     ' キー設定タブ
     '=========================================================================

@@ -17,6 +17,7 @@ Public Class JobTest
                 Assert.Equal(200, Main.barPosition.PositionMax)
                 Assert.Equal("line1" & vbCrLf & "line2", Main.txtLyrics.Text)
                 Assert.True(Main.picArtWork.Visible)
+                Assert.True(Main.txtLyrics.Bounds.Contains(Main.picArtWork.Bounds))
             End Sub)
     End Sub
 
@@ -160,7 +161,9 @@ Public Class JobTest
                     Main.mnuTrackList.ShowDropDown()
                     Assert.Equal({" - 前の10曲を表示 -", "3. Three - Beta (4:00)", "4. Four - Beta (2:30)", " - 次の10曲を表示 -"},
                                  TrackListTexts())
-                    Main.mnuTrackList.DropDownItems(3).PerformClick()
+                    ' 「次の10曲」をクリックすると、広げた一覧が開いたまま
+                    ClickItem(Main.mnuTrackList.DropDownItems(3))
+                    Assert.True(Main.mnuTrackList.DropDown.Visible)
                     Assert.Equal({" - 前の10曲を表示 -", "3. Three - Beta (4:00)", "4. Four - Beta (2:30)", "5. Five - Gamma (3:30)", "6. Six - Gamma (3:10)"},
                                  TrackListTexts())
                     Assert.True(CType(Main.mnuTrackList.DropDownItems(1), ToolStripMenuItem).Checked)
@@ -205,6 +208,9 @@ Public Class JobTest
                     Dim astrButtons() As String = ToolStripNames()
                     Answer(Sub(f)
                                With CType(f, frmSetting)
+                                   .TabControl1.SelectedTab = .tabShow1
+                                   .cboArtWorkPosition.SelectedItem = "右"
+                                   Settings.frmMain_txtLyrics_BackColor = Drawing.Color.Red
                                    .TabControl1.SelectedTab = .tabShow2
                                    .txtTrackInfoFormat_TitleNm.Text = "[Artist]: [Name]"
                                    .lstShowButtons.Items("mnuRepeatA").Checked = False
@@ -212,6 +218,8 @@ Public Class JobTest
                                End With
                            End Sub)
                     Main.mnuSetting.PerformClick()
+                    Assert.Equal("右", Settings.frmSetting_cboArtWorkPosition_Text)
+                    Assert.Equal(Drawing.Color.Red, Main.txtLyrics.BackColor)
                     Assert.Equal("[Artist]: [Name]", Settings.frmSetting_txtTrackInfoFormat_TitleNm_Text)
                     Assert.Equal("Alpha: One", Main.Text)
                     Assert.Equal("mnuRepeatA", Settings.frmMain_ToolStrip1_Overflow_Always_Items)
@@ -219,6 +227,8 @@ Public Class JobTest
                     ' ボタンの並びはそのまま（一覧に無い非表示の mnuArtistList は外れる）
                     Assert.Equal(astrButtons.Where(Function(n) n <> "mnuArtistList"), ToolStripNames())
                 Finally
+                    Settings.frmSetting_cboArtWorkPosition_Text = "歌詞の右下"
+                    Settings.frmMain_txtLyrics_BackColor = Drawing.SystemColors.Window
                     Settings.frmSetting_txtTrackInfoFormat_TitleNm_Text = "[Name] - [Artist]"
                     Settings.frmMain_ToolStrip1_Overflow_Always_Items = ""
                     Main.mnuRepeatA.Overflow = ToolStripItemOverflow.AsNeeded
@@ -466,19 +476,24 @@ Public Class JobTest
         Run(Sub()
                 Settings.frmSetting_chkStopWithITunes_Checked = True
                 Settings.frmSetting_chkEndWithITunes_Checked = True
+                Settings.frmSetting_cboArtWorkPosition_Text = "右"
                 Try
                     ResetPlayer()
                     PlayLibraryTrack(1, False)
                     Dim frm As frmMain = Main
+                    Dim frmArt As frmArtWork = Forms.frmArtWork
                     Answer(Reply(DialogResult.Yes))
                     frm.mnuEnd.PerformClick()
                     Assert.True(frm.IsDisposed)
+                    ' 開いていたアートワークのウィンドウも閉じる
+                    Assert.True(frmArt.IsDisposed)
                     Assert.Null(frm.goItunes)
                     ' 終了したプレーヤーは、次に繋ぐ時にライブラリを読み直す
                     Assert.Null(New iTunesApp().CurrentTrack)
                 Finally
                     Settings.frmSetting_chkStopWithITunes_Checked = False
                     Settings.frmSetting_chkEndWithITunes_Checked = False
+                    Settings.frmSetting_cboArtWorkPosition_Text = "歌詞の右下"
                 End Try
             End Sub)
     End Sub

@@ -132,6 +132,17 @@ Friend Module UI
     End Sub
 
     ''' <summary>
+    ''' 項目をマウスでクリックする（載せて押して離す。メニューは離した後で閉じる）
+    ''' </summary>
+    Friend Sub ClickItem(ByVal objItem As ToolStripItem)
+        Dim objArgs As New MouseEventArgs(MouseButtons.Left, 1, objItem.Bounds.X + 5, objItem.Bounds.Y + 5, 0)
+        For Each strName As String In {"OnMouseMove", "OnMouseDown", "OnMouseUp"}
+            GetType(Control).InvokeMember(strName, Reflection.BindingFlags.InvokeMethod Or PRIVATE_MEMBER, Nothing, objItem.Owner, New Object() {objArgs})
+        Next
+        Wait(100)
+    End Sub
+
+    ''' <summary>
     ''' 受けた引数をファイルに書く小さなスクリプトを作る
     ''' </summary>
     Friend Sub WriteArgumentsScript(ByVal strScript As String, ByVal strOut As String)

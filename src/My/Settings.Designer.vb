@@ -1074,7 +1074,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("100, 100")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("300, 300")>  _
         Public Property frmMain_Location() As Global.System.Drawing.Point
             Get
                 Return CType(Me("frmMain_Location"),Global.System.Drawing.Point)
