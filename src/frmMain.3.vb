@@ -177,6 +177,11 @@ Partial Public Class frmMain
 
     End Sub
 
+    'Mono は自分で描く枠をマウスで動かしても ResizeEnd を出さないので、左ボタンを押している間の Resize で保存する
+    Private Sub frmMain_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        If Control.MouseButtons = MouseButtons.Left Then frmMain_ResizeEnd(sender, e)
+    End Sub
+
     Private Sub frmMain_Keydown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         Dim eState As MyKey.KeyState

@@ -49,7 +49,8 @@ Partial Public Class frmSetting
             .HideSelection = False
             .Items.Clear()
             .SmallImageList = imgList
-            .ListViewItemSorter = New ListViewIndexComparer
+            'Mono は Insert の度に並べ替え、その間の Index は前の配置の位置を返すので、並べ替えを使わない（Insert した順に並ぶ）
+            If Type.GetType("Mono.Runtime") Is Nothing Then .ListViewItemSorter = New ListViewIndexComparer
         End With
         ' The marker is added before any button so the insert positions below can be counted from
         ' its index. It is always present, and only moving changes its place.

@@ -211,6 +211,13 @@ Public Class JobTest
                                    .TabControl1.SelectedTab = .tabShow1
                                    .cboArtWorkPosition.SelectedItem = "右"
                                    Settings.frmMain_txtLyrics_BackColor = Drawing.Color.Red
+                                   ' 「次の曲へ」を↑で2つ上げ、「前の曲へ」をドロップと同じ呼び方でミュートの後へ
+                                   .lstShowButtons.Items("mnuMoveNext").Selected = True
+                                   .btnMoveButtonUp.PerformClick()
+                                   .btnMoveButtonUp.PerformClick()
+                                   .lstShowButtons.Items("mnuMoveNext").Selected = False
+                                   .lstShowButtons.Items("mnuMovePrev").Selected = True
+                                   MyForm.ListView_MoveSelectedItems(.lstShowButtons, True, .lstShowButtons.Items("mnuSoundMute").Index)
                                    .TabControl1.SelectedTab = .tabShow2
                                    .txtTrackInfoFormat_TitleNm.Text = "[Artist]: [Name]"
                                    .lstShowButtons.Items("mnuRepeatA").Checked = False
@@ -224,8 +231,8 @@ Public Class JobTest
                     Assert.Equal("Alpha: One", Main.Text)
                     Assert.Equal("mnuRepeatA", Settings.frmMain_ToolStrip1_Overflow_Always_Items)
                     Assert.Equal(ToolStripItemOverflow.Always, Main.mnuRepeatA.Overflow)
-                    ' ボタンの並びはそのまま（一覧に無い非表示の mnuArtistList は外れる）
-                    Assert.Equal(astrButtons.Where(Function(n) n <> "mnuArtistList"), ToolStripNames())
+                    ' 動かした2つの他、ボタンの並びはそのまま（一覧に無い非表示の mnuArtistList は外れる）
+                    Assert.Equal({"mnuMoveNext", "mnuPlayPause", "mnuSoundMute", "mnuMovePrev"}.Concat(astrButtons.Skip(4).Where(Function(n) n <> "mnuArtistList")), ToolStripNames())
                 Finally
                     Settings.frmSetting_cboArtWorkPosition_Text = "歌詞の右下"
                     Settings.frmMain_txtLyrics_BackColor = Drawing.SystemColors.Window
@@ -414,6 +421,8 @@ Public Class JobTest
                 Try
                     ResetPlayer()
                     Main.Width += 20
+                    ' コードが変えた大きさは保存しない（マウスで枠を動かした時だけ Resize で保存する。ボタンの状態はテストから作れない）
+                    Assert.NotEqual(Main.Width, Settings.frmMain_Width)
                     GetType(Form).InvokeMember("OnResizeEnd", Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, Main, New Object() {EventArgs.Empty})
                     Assert.Equal(Main.Width, Settings.frmMain_Width)
                     PlayLibraryTrack(1)
