@@ -312,7 +312,7 @@ Partial Public Class frmMain
             End Select
         End With
 
-        If intPlayerPosition <> 0 Then
+        If intPlayerPosition <> 0 AndAlso IsAccessableITunes(True) Then
             SetPlayerPosition(goItunes.PlayerPosition + intPlayerPosition)
         End If
 

@@ -572,6 +572,7 @@ Partial Public Class frmMain
 
 
                     lblProcessing.Text = ("処理中です…(" & intTrack & "/" & .Count & ")")
+                    lblProcessing.Refresh()
                 Next
             End With
             ShowMsg(Me, "処理を完了しました。", MsgBoxStyle.Information, Nothing)

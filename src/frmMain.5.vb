@@ -23,9 +23,10 @@ Partial Public Class frmMain
 
     Private Sub mnuTool_アルバムをブラウズ_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuTool_アルバムをブラウズ.Click
         ' Matches by album name only, so tracks from other albums with the same name are listed
-        ' too. When nothing matches, the old list stays.
+        ' too. With no playing track, or when nothing matches, the old list stays.
+        If goItunes.CurrentTrack Is Nothing Then Exit Sub
         Dim objTracks As IITTrackCollection = goItunes.LibraryPlaylist.Search(goItunes.CurrentTrack.Album, ITPlaylistSearchField.ITPlaylistSearchFieldAlbums) 'ITByFieldAllはヘルプだとADOBの内容で検索出来るような記事が書かれていた
-        If objTracks.Count > 0 Then
+        If objTracks IsNot Nothing AndAlso objTracks.Count > 0 Then
             mnuTrackList.DropDownItems.Clear()
             For Each objTrack As IITTrack In objTracks
                 With CType(mnuTrackList.DropDownItems.Add(objTrack.Name), ToolStripMenuItem)

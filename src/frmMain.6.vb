@@ -335,6 +335,7 @@ Partial Public Class frmMain
                     ShowContents(CheckState.Checked, True)
                 End If
 
+                Dim fs As System.IO.FileStream = Nothing
                 Try
 
                     picArtWork.Visible = False
@@ -351,7 +352,7 @@ Partial Public Class frmMain
                         End Try
 
                         '一度FileStreamで開く必要あり。そうしないとファイルを削除できない
-                        Dim fs As New System.IO.FileStream(sPath, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                        fs = New System.IO.FileStream(sPath, System.IO.FileMode.Open, System.IO.FileAccess.Read)
 
                         If My.Settings.frmSetting_cboArtWorkPosition_Text = "歌詞の右下" Then
                             If txtLyrics.Visible AndAlso txtLyrics.Text <> "" Then
@@ -405,6 +406,8 @@ Partial Public Class frmMain
 
                 Catch ex As Exception
                     picArtWork.Visible = False
+                    ' 壊れた画像で失敗した時も、次に同じパスへ保存できるようにストリームを閉じる
+                    If fs IsNot Nothing Then fs.Close()
 
                     Dim sMsg As String = "アートワーク画像のファイル作成時にエラーが発生しました。"
 

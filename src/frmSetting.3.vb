@@ -303,9 +303,9 @@ Partial Public Class frmSetting
                             If .GetName(folCur) <> strCurFolder Then
                                 For Each strRevPath As String In .GetDirectories(folCur, FileIO.SearchOption.SearchTopLevelOnly, "*")
                                     Dim strRevFolder As String = .GetName(strRevPath)
-                                    If (Regex.IsMatch(strRevFolder, "^\d[.]\d[.]\d[.]\d$")) _
-                                    AndAlso strRevFolder <= strCurVersion _
-                                    AndAlso strMaxRevision < strRevFolder _
+                                    If (Regex.IsMatch(strRevFolder, "^\d+[.]\d+[.]\d+[.]\d+$")) _
+                                    AndAlso New Version(strRevFolder) <= New Version(strCurVersion) _
+                                    AndAlso New Version(strMaxRevision) < New Version(strRevFolder) _
                                     AndAlso .FileExists(.CombinePath(strRevPath, "user.config")) _
                                     Then
                                         strMaxRevision = strRevFolder
@@ -483,7 +483,7 @@ Partial Public Class frmSetting
     Private Sub dgvTrackInfoFormat_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvTrackInfoFormat.CellClick
         With dgvTrackInfoFormat
             ' Only the copy column reacts. It copies the token from colString in the same row.
-            If e.ColumnIndex = .Columns.Item("colCopy").Index Then
+            If e.ColumnIndex = .Columns.Item("colCopy").Index AndAlso e.RowIndex >= 0 Then
                 Try
                     My.Computer.Clipboard.SetText(MyCnv.ToStr(.Item(colString.Index, e.RowIndex).Value))
                 Catch ex As Exception

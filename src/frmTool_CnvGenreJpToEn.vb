@@ -221,13 +221,14 @@ Public Class frmTool_CnvGenreJpToEn
             ' later resizes it as the text changes, but it is not re-centred.
             .Location = New Point(CInt((Me.Width - .Width) / 2), CInt((Me.Height - .Height) / 2))
         End With
+        Dim sw As System.IO.StreamWriter = Nothing
         Try
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
             ' Paints the visible label and the wait cursor before the loop occupies the UI thread.
             Me.Refresh()
             ' append is False, so an existing file with the same name is overwritten. The
             ' second-resolution timestamp in the name is what keeps separate runs apart.
-            Dim sw As New System.IO.StreamWriter(strLogFilePath, False)
+            sw = New System.IO.StreamWriter(strLogFilePath, False)
             With frmMain.goItunes.LibraryPlaylist.Tracks
                 ' iTunes COM collections are 1-based. The upper bound .Count is evaluated once,
                 ' when the For loop starts.
@@ -257,20 +258,22 @@ Public Class frmTool_CnvGenreJpToEn
                         End If
                     End If
                     lblProcessing.Text = "処理中です…(" & idx & "/" & .Count & ")"
+                    lblProcessing.Refresh()
                 Next
             End With
-            sw.Close()
         Catch ex As Exception
             ' Any exception not caught per track ends the run here, including one raised while
-            ' walking the library, not only a failure to create the log. The counts gathered so
-            ' far are still reported below.
+            ' walking the library, not only a failure to create the log. The completion
+            ' messages below are not shown then.
             MyCommon.ShowMsg(Me, "ログファイル作成に失敗しました。" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "ログファイル作成エラー")
+            Exit Sub
         Finally
-            ' Runs on every path, so the cursor and label are restored even after a failure.
+            ' Runs on every path, so the log is closed and the cursor and label are restored even
+            ' after a failure.
+            If sw IsNot Nothing Then sw.Close()
             lblProcessing.Visible = False
             Me.Cursor = sbuf
         End Try
-        ' This follows the Finally, so it is also shown after an aborted run.
         If lngNg > 0 Then
             MyCommon.ShowMsg(Me, "変更できなかった曲が" & lngNg & "件存在した為、ログファイルに出力しました。" & vbCrLf & "(ログにて[Error!!]で始まる曲)" & vbCrLf & vbCrLf & _
                              "曲ファイルが読み取り専用になっていない等の確認をして下さい。", MsgBoxStyle.Exclamation)

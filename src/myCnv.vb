@@ -7,7 +7,7 @@ Public Class MyCnv
     ''' </summary>
     Public Shared Function ToTimeString(ByVal intSecond As Integer) As String
         If intSecond >= 3600 Then
-            Return TimeSerial(0, 0, intSecond).ToString("h:mm:ss")
+            Return TimeSerial(0, 0, intSecond).ToString("H:mm:ss")
         End If
         Return TimeSerial(0, 0, intSecond).ToString("m:ss")
     End Function

@@ -199,8 +199,8 @@ Public Class MyForm
         Dim lngLeft As Integer, lngTop As Integer
         With frmChild
             ' 表示位置を指定
-            lngLeft = .Owner.Location.X + (frmParant.Width - .Width) \ 2
-            lngTop = .Owner.Location.Y + (frmParant.Height - .Height) \ 2
+            lngLeft = frmParant.Location.X + (frmParant.Width - .Width) \ 2
+            lngTop = frmParant.Location.Y + (frmParant.Height - .Height) \ 2
 
             ' はみ出てしまう場合は表示位置を左上に
             If lngLeft < 0 Then
@@ -259,6 +259,7 @@ Public Class MyForm
             objColor = dlg.Color
         End If
         dlg = Nothing
+        Return objColor
     End Function
 #End Region
 #Region " Dialog_SetFont "
@@ -336,6 +337,7 @@ Public Class MyForm
                 ' 待ち時間指定有
                 p.WaitForExit(intWaitSec * 1000)
             End If
+            If p IsNot Nothing Then p.Dispose()
         Catch ex As Exception
             ' ファイル起動時にエラーが発生した
             MyCommon.ShowMsg(frmOwner, _

@@ -18,6 +18,22 @@ Public Class JobTest
                 Assert.Equal("line1" & vbCrLf & "line2", Main.txtLyrics.Text)
                 Assert.True(Main.picArtWork.Visible)
                 Assert.True(Main.txtLyrics.Bounds.Contains(Main.picArtWork.Bounds))
+                ' 壊れたアートワークでエラーになった後も、次のアートワークを出せる
+                Dim strArt As String = IO.Path.Combine(LibraryFolder, "art.png")
+                Dim abytArt() As Byte = IO.File.ReadAllBytes(strArt)
+                IO.File.WriteAllText(strArt, "broken")
+                Try
+                    Answer(Reply(DialogResult.OK))
+                    Main.mnuTool_Reload.PerformClick()
+                    Tick()
+                    Assert.False(Main.picArtWork.Visible)
+                Finally
+                    IO.File.WriteAllBytes(strArt, abytArt)
+                End Try
+                Answer(Reply(DialogResult.OK))
+                Main.mnuTool_Reload.PerformClick()
+                Tick()
+                Assert.True(Main.picArtWork.Visible)
             End Sub)
     End Sub
 
@@ -49,6 +65,13 @@ Public Class JobTest
                 Main.goItunes.PlayerPosition = 30
                 PressKey(Keys.Right)
                 Assert.Equal(35, Main.goItunes.PlayerPosition)
+                ' プレーヤーに繋がっていない時のシークのキーはエラーにしない
+                Main.goItunes = Nothing
+                Try
+                    PressKey(Keys.Right)
+                Finally
+                    Main.goItunes = New iTunesApp
+                End Try
             End Sub)
     End Sub
 

@@ -9,6 +9,7 @@ Public Class MyCnvTest
         Assert.Equal("1:15", MyCnv.ToTimeString(75))
         Assert.Equal("59:59", MyCnv.ToTimeString(3599))
         Assert.Equal("1:02:05", MyCnv.ToTimeString(3725))
+        Assert.Equal("13:53:20", MyCnv.ToTimeString(50000))
     End Sub
 
     <Fact>
