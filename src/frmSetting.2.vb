@@ -1,4 +1,0 @@
-Partial Public Class frmSetting
-    Inherits System.Windows.Forms.Form
-
-End Class
