@@ -246,33 +246,33 @@ Public Class MyKey
     ' -----------------------------------------------------------------------------
     Public Function HotKeyRegister(objKeyState As KeyState) As Boolean
 
-        Dim objKeyModifires As KeyModifiers = KeyModifiers.None
+        Dim objKeyModifiers As KeyModifiers = KeyModifiers.None
         Dim idHotKey As Integer
         Dim objParam As New IntPtr
 
         'キー指定判定
         If objKeyState.Control = True Then
-            objKeyModifires = objKeyModifires Or KeyModifiers.Control
+            objKeyModifiers = objKeyModifiers Or KeyModifiers.Control
         End If
         If objKeyState.Shift = True Then
-            objKeyModifires = objKeyModifires Or KeyModifiers.Shift
+            objKeyModifiers = objKeyModifiers Or KeyModifiers.Shift
         End If
         If objKeyState.Alt = True Then
-            objKeyModifires = objKeyModifires Or KeyModifiers.Alt
+            objKeyModifiers = objKeyModifiers Or KeyModifiers.Alt
         End If
         If objKeyState.Win = True Then
-            objKeyModifires = objKeyModifires Or KeyModifiers.Win
+            objKeyModifiers = objKeyModifiers Or KeyModifiers.Win
         End If
 
         Try
             'ID生成
-            idHotKey = objKeyState.KeyCode Or (objKeyModifires * &H100)
+            idHotKey = objKeyState.KeyCode Or (objKeyModifiers * &H100)
             ' Modifiers go in the low word and the key code in the high word, matching the
             ' WM_HOTKEY lParam. For Ctrl+Shift+A this is 0x00410006.
-            objParam = CType((CInt(objKeyModifires) Or (CInt(objKeyState.KeyCode) * &H10000)), System.IntPtr)
+            objParam = CType((CInt(objKeyModifiers) Or (CInt(objKeyState.KeyCode) * &H10000)), System.IntPtr)
 
             'ホットキー登録
-            If RegisterHotKey(OwnerHandle, idHotKey, objKeyModifires, objKeyState.KeyCode) = 0 Then
+            If RegisterHotKey(OwnerHandle, idHotKey, objKeyModifiers, objKeyState.KeyCode) = 0 Then
                 Return False
             End If
             'ID保持

@@ -67,8 +67,8 @@ Partial Public Class frmMain
 
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        Dim bEndITUnes As Boolean
-        bEndITUnes = False
+        Dim bEndITunes As Boolean
+        bEndITunes = False
         ' Only a user close goes through the tray, sleep-timer and quit prompts. Shutdown or
         ' Application.Exit skips straight to teardown.
         If e.CloseReason = CloseReason.UserClosing Then
@@ -101,7 +101,7 @@ Partial Public Class frmMain
                 If MyCommon.ShowMsg(Me, "iTunesも終了させますか？", _
                                   MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Nothing) _
                   = MsgBoxResult.Yes Then
-                    bEndITUnes = True
+                    bEndITunes = True
                 End If
             End If
 
@@ -143,7 +143,7 @@ Partial Public Class frmMain
         goItunes = Nothing
 
         If bITunesAccessable Then
-            If bEndITUnes Then
+            If bEndITunes Then
                 Dim oiTunesApp As New iTunesLib.iTunesAppClass
                 oiTunesApp.Quit()
                 oiTunesApp = Nothing

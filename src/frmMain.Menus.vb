@@ -459,17 +459,17 @@ Partial Public Class frmMain
 
         ' 1 builds a playlist of tracks with lyrics, 2 of tracks without, and 3 deletes file
         ' tracks with no location.
-        Dim intCommanType As Integer = 0
+        Dim intCommandType As Integer = 0
         '追加した場合のプレイリスト名(追加するコマンドが歌詞を無いプレイリストだけの場合)
         Dim strPlayListName As String = ""
         If sender Is mnuTool_歌詞が設定されている曲のプレイリスト作成 Then
-            intCommanType = 1
+            intCommandType = 1
             strPlayListName = "歌詞設定済み"
         ElseIf sender Is mnuTool_歌詞が設定されていない曲のプレイリスト作成 Then
-            intCommanType = 2
+            intCommandType = 2
             strPlayListName = "歌詞未設定"
         ElseIf sender Is mnuTool_元ファイルが存在しない曲を削除 Then
-            intCommanType = 3
+            intCommandType = 3
         End If
 
         If strPlayListName <> "" Then
@@ -505,12 +505,12 @@ Partial Public Class frmMain
                     ' 削除で曲数が減った時は、減った分だけ早く終える
                     If intTrack > .Count Then Exit For
                     '選択された処理を行う
-                    Select Case intCommanType
+                    Select Case intCommandType
                         Case 1, 2
                             Dim strLyrics As String
                             Try
                                 strLyrics = MyCnv.ToStr(CType(.Item(intTrack), IITFileOrCDTrack).Lyrics)
-                                If (intCommanType = 1 AndAlso strLyrics <> "") Or (intCommanType = 2 AndAlso strLyrics = "") Then
+                                If (intCommandType = 1 AndAlso strLyrics <> "") Or (intCommandType = 2 AndAlso strLyrics = "") Then
                                     'Podcast,Radio,Instrumental,Classical,Game musicのジャンルを除外する
                                     Dim strGenre As String = .Item(intTrack).Genre
                                     ' Genres are matched exactly and case-sensitively. These

@@ -420,16 +420,16 @@ Partial Public Class frmMain
         Try
             Select Case (m.Msg)
                 Case &H312  'WM_HOTKEY
-                    Dim hokk As MyKey.KeyState
-                    hokk = moHotKey.HotKeyGetKeyState(m.LParam)
+                    Dim objKeyState As MyKey.KeyState
+                    objKeyState = moHotKey.HotKeyGetKeyState(m.LParam)
                     If My.Settings.frmSetting_chkGlobalHotKeyWithWinKey_Checked Then
                         ' With this setting on, the Win flag is cleared before matching, so
                         ' ExecHotKeys sees the combination without Win.
-                        hokk.Win = False
+                        objKeyState.Win = False
                     End If
                     ' The return value is not used; the message has already been handled by the
                     ' base class.
-                    If ExecHotKeys(hokk) Then
+                    If ExecHotKeys(objKeyState) Then
                         '構わないので通しておく
                     End If
                 ' Pointing at the caption or the top and bottom edges expands the contents; the

@@ -233,15 +233,15 @@ Partial Public Class frmMain
 
         If SetSoundVolume(Integer.MinValue, -1 * iVolume, True) <= 0 Then Exit Sub '行われれば曲の終わりの前に最低音量になる
 
-        Static SoldVolumeDownCount As Integer = 0
+        Static siOldVolumeDownCount As Integer = 0
         ' The interval is recomputed only on the first step or when the step size changes. Static
         ' keeps the last step between ticks.
-        If mbStartVolumeDownSlowly = False OrElse SoldVolumeDownCount <> iVolume Then '初回もしくは音量の逓減数に変化がある場合、インターバルを変更する
+        If mbStartVolumeDownSlowly = False OrElse siOldVolumeDownCount <> iVolume Then '初回もしくは音量の逓減数に変化がある場合、インターバルを変更する
             mbStartVolumeDownSlowly = True
             If lngTotalDuration > 0 Then _
             TimerForVolumeDownSlowly.Interval = CInt(CDbl(lngTotalDuration * 1000) / CDbl(goItunes.SoundVolume) * iVolume * 1.2) + 1 '1.2は対応遅延？オーバー分　+1でなんか前に上がってきてしまう場合の対策
         End If
-        SoldVolumeDownCount = iVolume
+        siOldVolumeDownCount = iVolume
     End Sub
 
 End Class

@@ -158,19 +158,19 @@ Partial Public Class frmMain
             With mnuSoundMute
                 ' -1 can't be a volume, so the first tick always sets the icon. The thresholds are
                 ' below 30 for none, 30 to 59 for low, and 60 or more for full.
-                Static sbPrevMute As Integer = -1
+                Static siPrevVolume As Integer = -1
                 Static prevMute As Boolean = False
 
-                If sbPrevMute <> goItunes.SoundVolume OrElse prevMute <> goItunes.Mute Then
+                If siPrevVolume <> goItunes.SoundVolume OrElse prevMute <> goItunes.Mute Then
 
-                    sbPrevMute = goItunes.SoundVolume
+                    siPrevVolume = goItunes.SoundVolume
                     prevMute = goItunes.Mute
 
                     If prevMute Then
                         .Image = My.Resources.sound_mute
-                    ElseIf sbPrevMute < 30 Then
+                    ElseIf siPrevVolume < 30 Then
                         .Image = My.Resources.sound_none
-                    ElseIf sbPrevMute < 60 Then
+                    ElseIf siPrevVolume < 60 Then
                         .Image = My.Resources.sound_low
                     Else
                         .Image = My.Resources.sound
@@ -429,9 +429,9 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub InitMe(Optional ByVal isInitTooStrip As Boolean = False)
+    Private Sub InitMe(Optional ByVal isInitToolStrip As Boolean = False)
 
-        If isInitTooStrip Then
+        If isInitToolStrip Then
             Try
                 ' Only configuration errors are caught here; any other exception propagates to the
                 ' caller.

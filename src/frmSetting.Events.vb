@@ -185,11 +185,11 @@ Partial Public Class frmSetting
             Dim tia As ToolStripItemAlignment = ToolStripItemAlignment.Left
             ' Stays -1 only until the marker row is reached. Right-aligned placement uses it only
             ' after that point.
-            Dim intToolStir_Right_Start = -1 '右寄せのボタン開始位置 (-1の場合は追加が無いので処理無し)
+            Dim intToolStrip_Right_Start = -1 '右寄せのボタン開始位置 (-1の場合は追加が無いので処理無し)
             For Each lvi As ListViewItem In lstShowButtons.Items
                 If lvi.Text = SHOW_BUTTONS_RIGHT Then
                     tia = ToolStripItemAlignment.Right
-                    intToolStir_Right_Start = .Items.Count
+                    intToolStrip_Right_Start = .Items.Count
                 Else
                     Dim intInsertIdx As Integer = .Items.Count 'レコードの挿入位置(左寄せの場合は最後に追加)
                     Dim tio As ToolStripItemOverflow = ToolStripItemOverflow.AsNeeded
@@ -203,7 +203,7 @@ Partial Public Class frmSetting
                         lstOverflow_Never.Add(lvi.Name)
                         lstRight.Add(lvi.Name)
                         '右寄せはボタンの並び順は確定している為、開始位置に追加してして行く
-                        intInsertIdx = intToolStir_Right_Start
+                        intInsertIdx = intToolStrip_Right_Start
                     End If
                     Dim tsi As ToolStripItem = DirectCast(lvi.Tag, ToolStripItem)
                     tsi.Alignment = tia
@@ -212,15 +212,15 @@ Partial Public Class frmSetting
                     .Items.Insert(intInsertIdx, tsi)
                 End If
             Next
-            Dim IsInitFrmMainTor As Boolean = False
+            Dim isTempShowFrmMain As Boolean = False
             ' frmMain is shown only around SaveSettings and hidden again, so its visibility after
             ' OK is unchanged.
             If Not frmMain.Visible Then
-                IsInitFrmMainTor = True
+                isTempShowFrmMain = True
                 frmMain.Show()
             End If
             ToolStripManager.SaveSettings(frmMain)
-            If IsInitFrmMainTor Then
+            If isTempShowFrmMain Then
                 frmMain.Hide()
             End If
             ' Comma-joined command names. An empty list gives an empty string.

@@ -1,6 +1,6 @@
 Public Class frmSleepTimer
 
-    Private Overloads Sub frmSleepTimer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSleepTimer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         RadioButton_Select(grpWayOfSleep, My.Settings.frmSleepTimer_optWayOfSleep_Value)
         RadioButton_Select(grpProcOnSleep, My.Settings.frmSleepTimer_optProcOnSleep_Value)
         ' Called directly so the enabled states and time text match the restored settings even if
@@ -95,10 +95,10 @@ Public Class frmSleepTimer
         End With
     End Sub
 
-    Private Overloads Sub TimerForSleepTime_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerForSleepTime.Tick
+    Private Sub TimerForSleepTime_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerForSleepTime.Tick
         txtSleepTime.Text = Now.AddMinutes(txtSleepMinute.Value).ToString("HH:mm:ss")
     End Sub
 
-    Private Sub txtSleepMinute_ValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSleepMinute.KeyUp
+    Private Sub txtSleepMinute_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSleepMinute.KeyUp
     End Sub
 End Class

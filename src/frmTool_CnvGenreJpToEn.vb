@@ -214,7 +214,7 @@ Public Class frmTool_CnvGenreJpToEn
         Dim lngNg As Long = 0
         Dim strLogFilePath As String = MyCommon.GetAppPath(sCnvTitle & "ログ_" & Now.ToString("yyyyMMdd_HHmmss") & ".log")
 
-        Dim sbuf As Cursor = Me.Cursor
+        Dim oldCursor As Cursor = Me.Cursor
         With lblProcessing
             .Visible = True
             ' The label is centred once, from the outer form size and its current width. AutoSize
@@ -272,7 +272,7 @@ Public Class frmTool_CnvGenreJpToEn
             ' after a failure.
             If sw IsNot Nothing Then sw.Close()
             lblProcessing.Visible = False
-            Me.Cursor = sbuf
+            Me.Cursor = oldCursor
         End Try
         If lngNg > 0 Then
             MyCommon.ShowMsg(Me, "変更できなかった曲が" & lngNg & "件存在した為、ログファイルに出力しました。" & vbCrLf & "(ログにて[Error!!]で始まる曲)" & vbCrLf & vbCrLf & _

@@ -103,10 +103,10 @@ Public Class MyCnv
     End Function
 #End Region
 #Region " ReplaceSuffix "
-    Public Shared Function ReplaceSuffix(ByVal strValue As String, ByVal strSufix As String, Optional ByVal strReplacement As String = "") As String
-        If strValue.EndsWith(strSufix) Then
+    Public Shared Function ReplaceSuffix(ByVal strValue As String, ByVal strSuffix As String, Optional ByVal strReplacement As String = "") As String
+        If strValue.EndsWith(strSuffix) Then
             ' Only a trailing match is replaced, so ("a.mp3", ".mp3", ".m4a") gives "a.m4a".
-            strValue = strValue.Substring(0, Len(strValue) - Len(strSufix)) & strReplacement
+            strValue = strValue.Substring(0, Len(strValue) - Len(strSuffix)) & strReplacement
         End If
         Return strValue
     End Function

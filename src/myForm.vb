@@ -182,10 +182,10 @@ Public Class MyForm
     ''' Checks the button whose name ends in the suffix and unchecks the rest. Only one character is
     ''' compared, so a suffix of 10 or more never matches.
     ''' </summary>
-    Public Shared Sub RadioButton_Select(ByRef objGroup As GroupBox, ByVal srtSelectedSuffix As Int16)
+    Public Shared Sub RadioButton_Select(ByRef objGroup As GroupBox, ByVal shtSelectedSuffix As Int16)
         For Each objControl As Control In objGroup.Controls
             If TypeOf objControl Is RadioButton Then
-                If Right(objControl.Name, 1) = CStr(srtSelectedSuffix) Then
+                If Right(objControl.Name, 1) = CStr(shtSelectedSuffix) Then
                     CType(objControl, RadioButton).Checked = True
                 Else
                     CType(objControl, RadioButton).Checked = False
@@ -195,12 +195,12 @@ Public Class MyForm
     End Sub
 #End Region
 #Region " SetLocationCenterParent "
-    Public Shared Sub SetLocationCenterParent(ByRef frmChild As Form, ByRef frmParant As Form)
+    Public Shared Sub SetLocationCenterParent(ByRef frmChild As Form, ByRef frmParent As Form)
         Dim lngLeft As Integer, lngTop As Integer
         With frmChild
             ' 表示位置を指定
-            lngLeft = frmParant.Location.X + (frmParant.Width - .Width) \ 2
-            lngTop = frmParant.Location.Y + (frmParant.Height - .Height) \ 2
+            lngLeft = frmParent.Location.X + (frmParent.Width - .Width) \ 2
+            lngTop = frmParent.Location.Y + (frmParent.Height - .Height) \ 2
 
             ' はみ出てしまう場合は表示位置を左上に
             If lngLeft < 0 Then

@@ -6,12 +6,12 @@ Namespace My
                     .mnuNotifyIcon_ShowMe.PerformClick()
                 End If
 
-                Dim frmTopMost As Boolean
-                frmTopMost = .TopMost
+                Dim bolTopMost As Boolean
+                bolTopMost = .TopMost
                 ' Briefly setting TopMost raises the window above other applications, then the
                 ' user's own setting is restored.
                 .TopMost = True
-                .TopMost = frmTopMost
+                .TopMost = bolTopMost
 
                 .Activate()
             End With
