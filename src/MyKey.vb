@@ -138,7 +138,6 @@ Public Class MyKey
         Dim objKeyState As New KeyState
         Dim strTarget As String
         Dim objKeyManager As KeysConverter
-        Dim objException As Exception
 
         ' An empty string yields one empty piece, so the result is a KeyState with KeyCode None
         ' and no modifiers. Nothing as input raises a NullReferenceException here.
@@ -176,13 +175,12 @@ Public Class MyKey
                                 ' If several main-key pieces are present, the last one wins.
                                 objKeyState.KeyCode = objKeyManager.ConvertFromString(strTarget)
                             Catch ex As Exception
-                                objException = ex
                                 MyCommon.ShowMsg(Nothing, _
                                                  "キー情報取得時にエラーが発生しました。" & vbCrLf & vbCrLf & _
                                                  "キー文字列:" & strTarget & vbCrLf & _
-                                                 "エラータイプ:" & objException.GetType.ToString & vbCrLf & _
+                                                 "エラータイプ:" & ex.GetType.ToString & vbCrLf & _
                                                  "エラーメッセージ：" & vbCrLf & _
-                                                 objException.Message, _
+                                                 ex.Message, _
                                                  MsgBoxStyle.Exclamation, _
                                                  Nothing)
                                 ' For a structure, Nothing is the default KeyState, so a parse
@@ -326,14 +324,13 @@ Public Class MyKey
 
         Dim idHotKey As Integer
         Dim isResult As Boolean
-        Dim objException As Exception
 
         Try
             isResult = True
             ' A failed release does not stop the loop; the remaining IDs are still released and
             ' the result becomes False.
             For Each idHotKey In aIDs
-                If UnregisterHotKey(OwnerHandle, CInt(idHotKey)) = 0 Then
+                If UnregisterHotKey(OwnerHandle, idHotKey) = 0 Then
                     isResult = False
                 End If
             Next
@@ -344,12 +341,11 @@ Public Class MyKey
 
             Return isResult
         Catch ex As Exception
-            objException = ex
             MyCommon.ShowMsg(Nothing, _
                              "ホットキー解除時にエラーが発生しました。" & vbCrLf & vbCrLf & _
-                             "エラータイプ:" & objException.GetType.ToString & vbCrLf & _
+                             "エラータイプ:" & ex.GetType.ToString & vbCrLf & _
                              "エラーメッセージ：" & vbCrLf & _
-                             objException.Message, _
+                             ex.Message, _
                              MsgBoxStyle.Exclamation, _
                              Nothing)
             Return False

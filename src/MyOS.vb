@@ -51,8 +51,6 @@ Public Class MyOS
     ) As Boolean
 
         Dim objStartInfo As System.Diagnostics.ProcessStartInfo
-        Dim objProcess As System.Diagnostics.Process
-        Dim objException As Exception
 
         Try
             'アプリケーション起動情報生成
@@ -66,7 +64,7 @@ Public Class MyOS
             objStartInfo.CreateNoWindow = True
 
             'アプリケーション起動
-            objProcess = System.Diagnostics.Process.Start(objStartInfo)
+            System.Diagnostics.Process.Start(objStartInfo)
 
             ' This application exits on its own once shutdown.exe has started, instead of waiting
             ' to be closed by the shutdown.
@@ -74,12 +72,11 @@ Public Class MyOS
 
             Return True
         Catch ex As Exception
-            objException = ex
             MyCommon.ShowMsg(Nothing, _
                              "シャットダウン移行時にエラーが発生しました。" & vbCrLf & vbCrLf & _
-                             "エラータイプ:" & objException.GetType.ToString & vbCrLf & _
+                             "エラータイプ:" & ex.GetType.ToString & vbCrLf & _
                              "エラーメッセージ：" & vbCrLf & _
-                             objException.Message, _
+                             ex.Message, _
                              MsgBoxStyle.Exclamation, _
                              Nothing)
             Return False

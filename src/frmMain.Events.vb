@@ -29,9 +29,7 @@ Partial Public Class frmMain
             goItunes.BrowserWindow.Minimized = True
         End If
 
-        Dim intWidth As Integer
-        intWidth = My.Settings.frmMain_Width
-        Me.Width = intWidth
+        Me.Width = My.Settings.frmMain_Width
 
         ' Keep the saved width but pull the window back on screen if it starts left of or above
         ' the origin.

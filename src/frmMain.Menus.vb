@@ -48,7 +48,7 @@ Partial Public Class frmMain
             ' left by fX plus 6 puts that point under the cursor. Example: Width 100, Value 50,
             ' Maximum 100 gives (81 * 50) / 100 = 40.5, which CInt rounds to 40.
             Dim fX As Integer = CInt(((.Width - 6 - 13) * .Value) / .Maximum)
-            .Location = New Point(CInt((posInSpinButton.X - fX - 6)), 1)
+            .Location = New Point(posInSpinButton.X - fX - 6, 1)
         End With
 
         barVolume.Show()
@@ -149,7 +149,7 @@ Partial Public Class frmMain
                     lDuration += .ItemByPlayOrder(i).Duration
                     '再生中の楽曲は経過時間を減らす
                     If i = intCurrentPlayOrderIndex Then
-                        lDuration -= CLng(goItunes.PlayerPosition)
+                        lDuration -= goItunes.PlayerPosition
                     End If
                 Next
             End With
@@ -181,7 +181,6 @@ Partial Public Class frmMain
         Dim lPlaylistID As Integer
         Dim strPlayListPlayListIDGroup As String = ""
 
-        strPlayListPlayListIDGroup = ""
         For Each ITPlayList As IITPlaylist In goItunes.LibrarySource.Playlists
             strPlayListPlayListIDGroup &= ITPlayList.playlistID & ","
         Next
@@ -543,14 +542,13 @@ Partial Public Class frmMain
                                 '＊＊＊ファイルの存在チェック(tool:元ファイルが存在しない曲を削除相当)
                                 If .Item(intTrack).Kind = ITTrackKind.ITTrackKindFile _
                                         AndAlso MyCnv.ToStr(CType(.Item(intTrack), IITFileOrCDTrack).Location) = "" Then
-                                    ' OkCancel (1) Or AbortRetryIgnore (2) gives 3, the
-                                    ' YesNoCancel button set. Yes deletes the track, No skips it,
-                                    ' and Cancel stops the whole run.
+                                    ' Yes deletes the track, No skips it, and Cancel stops the
+                                    ' whole run.
                                     Select Case ShowMsg(Me, "以下の曲を削除してよろしいですか？" & vbNewLine _
                                         & "アーティスト：" & .Item(intTrack).Artist & vbNewLine _
                                         & "曲名：" & .Item(intTrack).Name & vbNewLine _
                                         & "キャンセルを押すと処理を中断します。",
-                                        MsgBoxStyle.Question Or MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore, "削除確認")
+                                        MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel, "削除確認")
 
                                         Case MsgBoxResult.Yes
                                             .Item(intTrack).Delete()

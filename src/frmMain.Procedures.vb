@@ -135,7 +135,6 @@ Partial Public Class frmMain
     Private Function GetCallExternalProgramText(ByVal strPath As String, ByVal intIndex As Integer) As String
         Dim intPosStart As Integer
         Dim intPosLast As Integer
-        Dim strTmp As String
 
         If (strPath.IndexOf("\ExtSupport.js") > 0 AndAlso strPath.IndexOf("[") > 0) Then
             Return "LyricsMasterの起動"
@@ -147,8 +146,7 @@ Partial Public Class frmMain
         intPosLast = strPath.ToLower().IndexOf(".exe") - 1
         If (intPosLast > 0) Then
             intPosStart = strPath.Substring(0, intPosLast).LastIndexOf("\")
-            strTmp = strPath.Substring(intPosStart + 1, intPosLast - intPosStart)
-            Return strTmp & "の起動"
+            Return strPath.Substring(intPosStart + 1, intPosLast - intPosStart) & "の起動"
         End If
 
         Return "外部プログラム" & intIndex & "の起動"

@@ -491,11 +491,8 @@ Partial Public Class frmMain
             FormBorderStyle = FormBorderStyle.SizableToolWindow
         End If
 
-        Dim iWidth As Integer
-        iWidth = Me.Width
         ' For example, a width of 400 with a 300-wide bar gives a minimum width of 110.
-        iWidth = iWidth - barPosition.Width + 10
-        MinimumSize = New Size(iWidth, 0)
+        MinimumSize = New Size(Me.Width - barPosition.Width + 10, 0)
 
         ' All hotkeys are unregistered first so that InitMe can be called again after settings
         ' change.
@@ -621,8 +618,7 @@ Partial Public Class frmMain
     End Function
     Private Function CheckLyrics() As Boolean
 
-        ' Nothing converts to False in this Boolean function.
-        If Not Visible OrElse Not IsAccessableITunes(False) OrElse goItunes.CurrentTrack Is Nothing Then Return Nothing
+        If Not Visible OrElse Not IsAccessableITunes(False) OrElse goItunes.CurrentTrack Is Nothing Then Return False
 
         Try
             If CType(goItunes.CurrentTrack, IITFileOrCDTrack).Lyrics <> txtLyrics.Text Then
@@ -632,6 +628,6 @@ Partial Public Class frmMain
             End If
         Catch ex As Exception
         End Try
-        Return Nothing
+        Return False
     End Function
 End Class
