@@ -1,13 +1,13 @@
 Imports System.Linq
 
 ''' <summary>
-''' shared/JOBS.md の仕事を、利用者と同じ操作（メニューのクリック、キー、フォームのイベント）で1つずつ確かめる。
+''' このプログラムの仕事を、利用者と同じ操作（メニューのクリック、キー、フォームのイベント）で1つずつ確かめる。
 ''' </summary>
 <Collection("UI")>
-Public Class JobTest
+Public Class OperationTest
 
     <Fact>
-    Public Sub Job01_ShowsThePlayingTrack()
+    Public Sub ShowsThePlayingTrack()
         Run(Sub()
                 ResetPlayer()
                 Main.goItunes.LibraryPlaylist.Tracks.Item(1).Play()
@@ -38,7 +38,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job02_PlayPauseNextPrevious()
+    Public Sub PlayPauseNextPrevious()
         Run(Sub()
                 ResetPlayer()
                 Main.mnuPlayPause.PerformClick()
@@ -58,7 +58,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job03_SeekKey()
+    Public Sub SeekKey()
         Run(Sub()
                 ResetPlayer()
                 PlayLibraryTrack(1)
@@ -76,7 +76,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job04_VolumeAndMute()
+    Public Sub VolumeAndMute()
         Run(Sub()
                 ResetPlayer()
                 PressKey(Keys.Up)
@@ -88,7 +88,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job05_ShuffleAndRepeat()
+    Public Sub ShuffleAndRepeat()
         Run(Sub()
                 ResetPlayer()
                 PlayLibraryTrack(1)
@@ -108,7 +108,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job06_RepeatAB()
+    Public Sub RepeatAB()
         Run(Sub()
                 ResetPlayer()
                 PlayLibraryTrack(1)
@@ -132,7 +132,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job07_Rating()
+    Public Sub Rating()
         Run(Sub()
                 ResetPlayer()
                 Dim objTrack As IITFileOrCDTrack = PlayLibraryTrack(2)
@@ -144,7 +144,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job08_EditLyrics()
+    Public Sub EditLyrics()
         Run(Sub()
                 ResetPlayer()
                 Dim objTrack As IITFileOrCDTrack = PlayLibraryTrack(1)
@@ -158,7 +158,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job09_PlaylistsMenu()
+    Public Sub PlaylistsMenu()
         Run(Sub()
                 ResetPlayer()
                 Main.goItunes.LibrarySource.Playlists.Item(3).PlayFirstTrack()
@@ -174,7 +174,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job10_TrackListMenu()
+    Public Sub TrackListMenu()
         Run(Sub()
                 Settings.frmSetting_txtTrackListPrev_Value = 0
                 Settings.frmSetting_txtTrackListNext_Value = 1
@@ -205,7 +205,7 @@ Public Class JobTest
     End Function
 
     <Fact>
-    Public Sub Job11_SleepTimer()
+    Public Sub SleepTimer()
         Run(Sub()
                 ResetPlayer()
                 PlayLibraryTrack(1, False)
@@ -223,7 +223,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job12_SettingsDialog()
+    Public Sub SettingsDialog()
         Run(Sub()
                 Try
                     ResetPlayer()
@@ -272,7 +272,7 @@ Public Class JobTest
     End Function
 
     <Fact>
-    Public Sub Job13_HotKey()
+    Public Sub HotKey()
         Run(Sub()
                 ResetPlayer()
                 PlayLibraryTrack(1)
@@ -284,7 +284,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job14_TrayIcon()
+    Public Sub TrayIcon()
         Run(Sub()
                 Settings.frmSetting_chkShowInTaskTrayOnClose_Checked = True
                 Try
@@ -305,7 +305,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job15_TrackInfo()
+    Public Sub TrackInfo()
         Run(Sub()
                 ResetPlayer()
                 PlayLibraryTrack(2)
@@ -319,7 +319,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job16_About()
+    Public Sub About()
         Run(Sub()
                 Dim strTitle As String = Nothing
                 Answer(Sub(f)
@@ -332,7 +332,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job17_ExternalProgram()
+    Public Sub ExternalProgram()
         Run(Sub()
                 Dim strOut As String = IO.Path.Combine(LibraryFolder, "args.txt")
                 Dim strScript As String = IO.Path.Combine(LibraryFolder, "ext.sh")
@@ -355,7 +355,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job18_Reload()
+    Public Sub Reload()
         Run(Sub()
                 ResetPlayer()
                 Dim objTrack As IITFileOrCDTrack = PlayLibraryTrack(1)
@@ -369,7 +369,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job19_OpenFolderOfPlayingFile()
+    Public Sub OpenFolderOfPlayingFile()
         Run(Sub()
                 ' EXPLORER.EXE の代わりに、頼まれた引数をファイルに書くスクリプトを PATH の先頭に置く
                 Dim strBin As String = IO.Path.Combine(LibraryFolder, "bin")
@@ -386,7 +386,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job20_ConvertGenres()
+    Public Sub ConvertGenres()
         Run(Sub()
                 ResetPlayer()
                 Main.mnuTool_日本語のジャンル名を英語に一括変換.PerformClick()
@@ -407,7 +407,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job21_LyricsPlaylistAndDeleteMissing()
+    Public Sub LyricsPlaylistAndDeleteMissing()
         Run(Sub()
                 ResetPlayer()
                 Answer(Reply(DialogResult.OK, "With"), Reply(DialogResult.OK), Reply(DialogResult.OK))
@@ -425,10 +425,12 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job22_ShowPlayerWindow()
+    Public Sub ShowPlayerWindow()
         Run(Sub()
                 ResetPlayer()
                 Main.goItunes.BrowserWindow.Minimized = True
+                ' ここには iTunes のウィンドウが無いので、コントローラの見出しが「iTunes」で始まらない時は AppActivate が失敗のメッセージを出す
+                Answer(Reply(DialogResult.OK))
                 Main.mnuShowITunes.PerformClick()
                 Assert.False(Main.goItunes.BrowserWindow.Minimized)
                 Main.mnuShowITunes.PerformClick()
@@ -437,7 +439,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job23_WindowSizeAndTitleScroll()
+    Public Sub WindowSizeAndTitleScroll()
         Run(Sub()
                 Settings.frmSetting_chkScrollTitleNm_Checked = True
                 Settings.frmSetting_txtScrollTitleNmWaitSec_Value = 1
@@ -462,7 +464,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job24_ArtworkWindow()
+    Public Sub ArtworkWindow()
         Run(Sub()
                 Settings.frmSetting_cboArtWorkPosition_Text = "右"
                 Try
@@ -482,7 +484,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job25_TaskbarProgress()
+    Public Sub TaskbarProgress()
         Run(Sub()
                 ResetPlayer()
                 PlayLibraryTrack(1)
@@ -504,7 +506,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job26_EndPausesAndQuitsThePlayer()
+    Public Sub EndPausesAndQuitsThePlayer()
         Run(Sub()
                 Settings.frmSetting_chkStopWithITunes_Checked = True
                 Settings.frmSetting_chkEndWithITunes_Checked = True
@@ -531,7 +533,7 @@ Public Class JobTest
     End Sub
 
     <Fact>
-    Public Sub Job27_SecondStartShowsTheWindow()
+    Public Sub SecondStartShowsTheWindow()
         Run(Sub()
                 Settings.frmSetting_chkShowInTaskTrayOnClose_Checked = True
                 Try
