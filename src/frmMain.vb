@@ -13,10 +13,6 @@ Partial Public Class frmMain
     'Windows フォーム デザイナーで必要です。
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' Windows Forms timers tick on the UI thread through the message loop. Their handlers can
-    ''' touch controls directly, but a slow handler freezes the window while it runs.
-    ''' </summary>
     Friend WithEvents TimerForWatchITunes As System.Windows.Forms.Timer
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents mnuMovePrev As System.Windows.Forms.ToolStripButton
@@ -43,10 +39,6 @@ Partial Public Class frmMain
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator_End As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuEnd As System.Windows.Forms.ToolStripMenuItem
-    ''' <summary>
-    ''' Handles clauses refer to these field names, so renaming a menu field means renaming it in
-    ''' its Handles clause as well.
-    ''' </summary>
     Friend WithEvents mnuTool_日本語のジャンル名を英語に一括変換 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuTool As System.Windows.Forms.ToolStripDropDownButton
     Friend WithEvents mnuTool_アーティストをブラウズ As System.Windows.Forms.ToolStripMenuItem
@@ -83,10 +75,6 @@ Partial Public Class frmMain
     Friend WithEvents mnuTool_再生中のファイルを含むフォルダを開く As ToolStripMenuItem
     Friend WithEvents TimerForDoubleClick As System.Windows.Forms.Timer
     Friend WithEvents picHideToolStripBottomLine As PictureBox
-    ''' <summary>
-    ''' The Global prefix makes Framework resolve from the root namespace, not from a Framework
-    ''' namespace nested under iTunesController.
-    ''' </summary>
     Friend WithEvents barPosition As Global.Framework.Controls.XpProgressBar
     Friend WithEvents picArtWork As PictureBox
     Friend WithEvents barPosition2 As Global.Framework.Controls.XpProgressBar
@@ -131,10 +119,6 @@ Partial Public Class frmMain
     ''' </summary>
     Private moHotKey As New MyKey(Handle)
 
-    ''' <summary>
-    ''' Every WithEvents control field above stays Nothing until InitializeComponent runs, so
-    ''' nothing may use a control before this call.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -142,9 +126,7 @@ Partial Public Class frmMain
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' Finally makes sure the base form is disposed even if disposing the components throws.
         Try
-            ' The components container can be Nothing, so it is checked before it is disposed.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If

@@ -5,18 +5,9 @@ Partial Public Class frmSetting
     'Windows フォーム デザイナーで必要です。
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' Because these fields are WithEvents, Handles clauses attach to whatever object the field
-    ''' holds. Assigning a new control to a field moves the handlers to it, and the old control
-    ''' stops raising them.
-    ''' </summary>
     Friend WithEvents GroupBox1 As GroupBox
     Friend WithEvents btnLyricsFont As Button
     Friend WithEvents btnLyricsBackColor As Button
-    ''' <summary>
-    ''' The same FontDialog is reused for every font button. Its Font and Color still hold the last
-    ''' choice unless they are set before each ShowDialog.
-    ''' </summary>
     Friend WithEvents FontDialog1 As FontDialog
     Friend WithEvents GroupBox3 As GroupBox
     Friend WithEvents txtTrackListPrev As NumericUpDown
@@ -58,10 +49,6 @@ Partial Public Class frmSetting
     Friend WithEvents Label3 As Label
     Friend WithEvents txtKey_ShowFrmSetting As TextBox
     Friend WithEvents chkShowInTaskTray As CheckBox
-    ''' <summary>
-    ''' One ToolTip instance serves every control on the form. Its text is set per control with
-    ''' SetToolTip, not by a property on the control.
-    ''' </summary>
     Friend WithEvents ToolTip1 As ToolTip
     Friend WithEvents chkEndWithITunes As CheckBox
     Friend WithEvents tabETC As TabPage
@@ -110,19 +97,11 @@ Partial Public Class frmSetting
 
 #Region " 定数定義 "
 
-    ''' <summary>
-    ''' These display strings are private to this class. Editing the text changes what the user sees
-    ''' for these entries in the settings list.
-    ''' </summary>
     Private Const SHOW_BUTTONS_RIGHT As String = "[ 以下右寄せ ]"
     Private Const SHOW_BUTTONS_SEPARATOR As String = "----------"
 
 #End Region
 
-    ''' <summary>
-    ''' InitializeComponent must run before any field below is read. Until then every control field
-    ''' is Nothing, so setting-loading code belongs after this call.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -130,18 +109,11 @@ Partial Public Class frmSetting
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' Disposal order is fixed: the container-owned components such as ToolTip1 and FontDialog1
-        ' go first, then the form itself.
         Try
-            ' components stays Nothing when the designer adds no container-owned parts, so it is
-            ' checked first. When disposing is False, the call came from the finalizer, and other
-            ' managed objects must not be touched.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
         Finally
-            ' This sits in Finally so the base form still releases its handle and child controls
-            ' even if disposing the components throws.
             MyBase.Dispose(disposing)
         End Try
     End Sub
